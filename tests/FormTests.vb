@@ -30,10 +30,10 @@ Public Class FormTests
         Assert.Equal(filled, Boxes().Select(Function(box) box.Text))
         Assert.True(Find(Of CheckBox)("checkDHCP").Enabled)
         Assert.True(Find(Of Button)("btnMod").Enabled)
-        ' An adapter with no IP settings leaves the boxes as they are.
+        ' An adapter with no IP settings empties the boxes, so no other adapter's values are applied to it.
         Find(Of ListBox)("dropAdapters").SelectedIndex = 2
         Assert.Equal("00:1A:2B:3C:4D:03", Find(Of Label)("lblMAC").Text)
-        Assert.Equal(filled, Boxes().Select(Function(box) box.Text))
+        Assert.All(Boxes(), Sub(box) Assert.Equal("", box.Text))
     End Sub
 
     <Fact>

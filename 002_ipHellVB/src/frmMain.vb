@@ -41,6 +41,11 @@ Public Class frmMain
 			txtIP1.Text = bitIP(1)
 			txtIP2.Text = bitIP(2)
 			txtIP3.Text = bitIP(3)
+		Else
+			txtIP0.Text = ""
+			txtIP1.Text = ""
+			txtIP2.Text = ""
+			txtIP3.Text = ""
 		End If
 
 		Dim bitSUB() As String
@@ -50,6 +55,11 @@ Public Class frmMain
 			txtSub1.Text = bitSUB(1)
 			txtSub2.Text = bitSUB(2)
 			txtSub3.Text = bitSUB(3)
+		Else
+			txtSub0.Text = ""
+			txtSub1.Text = ""
+			txtSub2.Text = ""
+			txtSub3.Text = ""
 		End If
 
 		Dim bitGAT() As String
@@ -59,6 +69,11 @@ Public Class frmMain
 			txtGat1.Text = bitGAT(1)
 			txtGat2.Text = bitGAT(2)
 			txtGat3.Text = bitGAT(3)
+		Else
+			txtGat0.Text = ""
+			txtGat1.Text = ""
+			txtGat2.Text = ""
+			txtGat3.Text = ""
 		End If
 
 	End Sub
