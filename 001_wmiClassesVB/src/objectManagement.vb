@@ -42,16 +42,19 @@ Public Class networkAdapter
         Dim objSearch As New System.Management.ManagementObjectSearcher(objQuery)
         Dim objOrignal As ManagementObject
         Dim targetObj As objectManagement
+        Dim objFound As ManagementObjectCollection = objSearch.Get
 
         'we must look in the collection if an Network Adapter exists. If it does
         'then we do the complement 
-        For Each objOrignal In objSearch.Get
+        For Each objOrignal In objFound
             ' Win32_NetworkAdapter.DeviceID is reused as the Index key of
             ' Win32_NetworkAdapterConfiguration, so each adapter wraps its configuration object,
             ' not the adapter object itself.
             targetObj = New objectManagement(objOrignal.Item("DeviceID"))
             adapterCollection.Add(New adapter(targetObj.objWMI))
+            objOrignal.Dispose()
         Next
+        objFound.Dispose()
 
     End Sub
 

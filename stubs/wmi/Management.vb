@@ -21,9 +21,9 @@ Namespace System.Management
         End Sub
 
         ' Win32_NetworkAdapter: one object a line, its DeviceID the line's Index.
-        Public Function [Get]() As List(Of ManagementObject)
+        Public Function [Get]() As ManagementObjectCollection
             If query.ClassName <> "Win32_NetworkAdapter" Then Throw New NotSupportedException(query.ClassName)
-            Dim found As New List(Of ManagementObject)
+            Dim found As New ManagementObjectCollection
             For Each fields As String() In Repository.Read()
                 Dim obj As New ManagementObject()
                 obj("DeviceID") = fields(0)
@@ -33,8 +33,21 @@ Namespace System.Management
         End Function
     End Class
 
+    ' Disposable as the framework's are, though nothing native is held here to release.
+    Public Class ManagementObjectCollection
+        Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
+    End Class
+
     Public Class ManagementBaseObject
+        Implements IDisposable
         Private ReadOnly values As New Dictionary(Of String, Object)
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         Default Public Property Item(ByVal name As String) As Object
             Get
