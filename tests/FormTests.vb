@@ -52,7 +52,7 @@ Public Class FormTests
         Find(Of TextBox)("txtSub2").Text = "0"
         Find(Of TextBox)("txtGat3").Text = "254"
         Find(Of Button)("btnMod").PerformClick()
-        Assert.Equal("1|Sample Ethernet Adapter|00:1A:2B:3C:4D:01|192.0.2.99|255.255.0.0|192.0.2.254|False", Line(1))
+        Assert.Equal("0|Sample Ethernet Adapter|00:1A:2B:3C:4D:01|192.0.2.99|255.255.0.0|192.0.2.254|False", Line(1))
     End Sub
 
     <Fact>
@@ -60,7 +60,7 @@ Public Class FormTests
         Find(Of ListBox)("dropAdapters").SelectedIndex = 0
         Find(Of CheckBox)("checkDHCP").Checked = True
         Find(Of Button)("btnMod").PerformClick()
-        Assert.Equal("1|Sample Ethernet Adapter|00:1A:2B:3C:4D:01|192.0.2.10|255.255.255.0|192.0.2.1|True", Line(1))
+        Assert.Equal("0|Sample Ethernet Adapter|00:1A:2B:3C:4D:01|192.0.2.10|255.255.255.0|192.0.2.1|True", Line(1))
     End Sub
 
     Public Overrides Sub Dispose()

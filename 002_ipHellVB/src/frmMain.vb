@@ -30,9 +30,9 @@ Public Class frmMain
 		' Both controls start disabled and stay so until an adapter is selected.
 		btnMod.Enabled = True
 		checkDHCP.Enabled = True
-		' The list index maps to a device ID by adding 1, so this relies on the list being
-		' filled in the same order as adapterCollection in Form1_Load.
-		Dim Adpt As adapter = objAdapt.adapterCollection.findByDeviceID(dropAdapters.SelectedIndex + 1)
+		' The list is filled in the same order as adapterCollection in Form1_Load, so the list
+		' index is the collection index.
+		Dim Adpt As adapter = objAdapt.adapterCollection.getItem(dropAdapters.SelectedIndex)
 		lblMAC.Text = Adpt.MACAddress
 		Dim bitIP() As String
 		If IsArray(Adpt.IPAddress) Then
@@ -80,7 +80,7 @@ Public Class frmMain
 
 	Private Sub btnMod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMod.Click
 		' Scopro qual è la scheda di rete
-		Dim Adpt As adapter = objAdapt.adapterCollection.findByDeviceID(dropAdapters.SelectedIndex + 1)
+		Dim Adpt As adapter = objAdapt.adapterCollection.getItem(dropAdapters.SelectedIndex)
 		' The static settings are rebuilt from the twelve boxes as dotted strings, the reverse
 		' of the split done on selection.
 		If checkDHCP.Checked = True Then
