@@ -40,19 +40,19 @@ Public Class networkAdapter
         Dim objQuery As New System.Management.SelectQuery("Win32_NetworkAdapter")
 
         Dim objSearch As New System.Management.ManagementObjectSearcher(objQuery)
-        Dim objOrignal As ManagementObject
+        Dim objOriginal As ManagementObject
         Dim targetObj As objectManagement
         Dim objFound As ManagementObjectCollection = objSearch.Get
 
         'we must look in the collection if an Network Adapter exists. If it does
         'then we do the complement 
-        For Each objOrignal In objFound
+        For Each objOriginal In objFound
             ' Win32_NetworkAdapter.DeviceID is reused as the Index key of
             ' Win32_NetworkAdapterConfiguration, so each adapter wraps its configuration object,
             ' not the adapter object itself.
-            targetObj = New objectManagement(objOrignal.Item("DeviceID"))
+            targetObj = New objectManagement(objOriginal.Item("DeviceID"))
             adapterCollection.Add(New adapter(targetObj.objWMI))
-            objOrignal.Dispose()
+            objOriginal.Dispose()
         Next
         objFound.Dispose()
 
@@ -62,7 +62,7 @@ End Class
 
 Public Class adapter
 
-    Private strDeviceID As UInteger
+    Private intDeviceID As UInteger
     Private strDescription As String
     Private strMACAddress As String
     Private strIPAddress() As String
@@ -82,7 +82,7 @@ Public Class adapter
         strDescription = objWMI("Description")
         ' DirectCast needs the boxed value to be exactly UInteger, as the WMI uint32 Index is. Any
         ' other type throws.
-        strDeviceID = DirectCast(objWMI("Index"), UInteger)
+        intDeviceID = DirectCast(objWMI("Index"), UInteger)
         myObj = objWMI
     End Sub
 
@@ -123,7 +123,7 @@ Public Class adapter
 
     Public ReadOnly Property DeviceID() As String
         Get
-            Return strDeviceID.ToString
+            Return intDeviceID.ToString
         End Get
     End Property
 
