@@ -80,9 +80,7 @@ Public Class adapter
         strIPSubnet = objWMI("IPSubnet")
         strDefaultIPGateway = objWMI("DefaultIPGateway")
         strDescription = objWMI("Description")
-        ' DirectCast needs the boxed value to be exactly UInteger, as the WMI uint32 Index is. Any
-        ' other type throws.
-        intDeviceID = DirectCast(objWMI("Index"), UInteger)
+        intDeviceID = objWMI("Index")
         myObj = objWMI
     End Sub
 
