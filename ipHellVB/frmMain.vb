@@ -19,7 +19,7 @@ Public Class frmMain
 		Application.Run(New frmMain())
 	End Sub
 
-	Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		' Carico le schede di rete
 		For Each objAdapter As adapter In objAdapt.adapterCollection
 			dropAdapters.Items.Add(objAdapter.Description)
@@ -30,7 +30,7 @@ Public Class frmMain
 		' Both controls start disabled and stay so until an adapter is selected.
 		btnMod.Enabled = True
 		checkDHCP.Enabled = True
-		' The list is filled in the same order as adapterCollection in Form1_Load, so the list
+		' The list is filled in the same order as adapterCollection in frmMain_Load, so the list
 		' index is the collection index.
 		Dim Adpt As adapter = objAdapt.adapterCollection.getItem(dropAdapters.SelectedIndex)
 		lblMAC.Text = Adpt.MACAddress
