@@ -164,7 +164,7 @@ Public Class adaptersCollection
         Me.List.Add(adapterItem)
     End Sub
 
-    'Neden the collection leverages from the base class it takes care of
+    'Since the collection leverages from the base class it takes care of
     'low level function as add, remove and so.
     Public Function Remove(ByVal index As Integer) As Boolean
         ' An out-of-range index returns False rather than throwing.
